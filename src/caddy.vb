@@ -979,13 +979,13 @@ Public Class caddy
 
     Public Sub run1()
         If runflag = 1 Then
-            SendKeys.SendWait("^{a}")
+            SendKeys.SendWait("^a")
             My.Computer.Keyboard.SendKeys(pvar(1, butnumber), True)
             runflag = 0
             My.Computer.Keyboard.SendKeys(vbCr, True)
             Me.Visible = True
         Else
-            SendKeys.SendWait("^{a}")
+            SendKeys.SendWait("^a")
             My.Computer.Keyboard.SendKeys(pvar(2, butnumber), True)
             My.Computer.Keyboard.SendKeys(vbTab, True)
             Timer2.Enabled = True
@@ -993,7 +993,7 @@ Public Class caddy
     End Sub
     Public Sub run2()
         Call turnbutcolornormal()
-        SendKeys.SendWait("^{a}")
+        SendKeys.SendWait("^a")
         My.Computer.Keyboard.SendKeys(pvar(3, butnumber), True)
         If pvar(4, butnumber) = "1" Then
             My.Computer.Keyboard.SendKeys(vbCr, True)
@@ -1222,7 +1222,7 @@ Public Class caddy
             Me.Left = (Screen.PrimaryScreen.WorkingArea.Width - Me.Width) / 2
             Call turnonleft()
         End If
-        cmdmove.Focus()
+        If a = 10 Or a = 13 Or a = 27 Then cmdmove.Focus()
     End Sub
 
     Private Sub mnuabout_Click(sender As Object, e As EventArgs) Handles mnuabout.Click
@@ -1247,7 +1247,7 @@ Public Class caddy
         Timer3.Enabled = True
         cmdstart.Focus()
     End Sub
-    Private Sub Timer3_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
+    Private Sub Timer3_Tick(sender As Object, e As EventArgs) Handles Timer3.Tick
         Timer3.Enabled = False
         image1.Image = image2.Image
         cmdstart.Focus()
