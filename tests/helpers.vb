@@ -44,12 +44,20 @@ Public Class helpers
         Return f
     End Function
 
-    Private Sub raise(c As Control, name As String, e As EventArgs)
-        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
+    Public Sub raise(c As Control, name As String, e As EventArgs)
+        c.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
     End Sub
 
     Public Sub key(c As Control, ch As Char)
         raise(c, "OnKeyPress", New KeyPressEventArgs(ch))
+    End Sub
+
+    ' types into whichever control of the form has the focus, key by key, as the keyboard does
+    Public Sub typed(f As Form, text As String)
+        For Each ch In text
+            Dim m = Message.Create(f.ActiveControl.Handle, &H102, New IntPtr(AscW(ch)), IntPtr.Zero)
+            f.ActiveControl.GetType().GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.ActiveControl, {m})
+        Next
     End Sub
 
     Public Sub mouse(c As Control, Optional b As MouseButtons = MouseButtons.Left)
