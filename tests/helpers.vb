@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' Starts the form as the program does, in a new folder of its own, and answers its modal
 ' dialogs: each message box or file dialog that opens takes the next answer (a button's
 ' text, or a file's path), OK when none is left; what each message box said is kept in seen.
