@@ -35,9 +35,9 @@ Public Class helpers
         Return f
     End Function
 
-    Public Function unlocked(Optional text As String = data, Optional pw As String = "pw") As caddy.caddy
-        Dim f = start(text)
-        f.cmdstart.Text = pw
+    Public Function unlocked() As caddy.caddy
+        Dim f = start(data)
+        f.cmdstart.Text = "pw"
         key(f.cmdstart, vbCr)
         Return f
     End Function
@@ -66,9 +66,9 @@ Public Class helpers
         raise(c, "OnClick", EventArgs.Empty)
     End Sub
 
-    Public Sub pump(ms As Integer, Optional until As Func(Of Boolean) = Nothing)
+    Public Sub pump(ms As Integer, until As Func(Of Boolean))
         Dim stopat = Now.AddMilliseconds(ms)
-        Do While Now < stopat AndAlso (until Is Nothing OrElse Not until())
+        Do While Now < stopat AndAlso Not until()
             Application.DoEvents()
             Threading.Thread.Sleep(10)
         Loop
