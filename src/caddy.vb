@@ -1211,8 +1211,8 @@ Public Class caddy
                 cmdstart.Text = ""
             End If
 
-        ElseIf a = 27 Then
-            'Escape Key
+        ElseIf a = 27 And (image1.Visible Or cmdstart.Text = startcode) Then
+            'Escape Key: leaves the help screen, or opens as Enter does when the password is right
             image1.Height = 100
             image1.Width = 50
             image1.Visible = False

@@ -16,6 +16,9 @@ Public Class jobtests
 
     <Fact>
     Public Sub job02_unlock()
+        Dim g = start(data)
+        key(g.cmdstart, Chr(27))
+        Assert.False(g.cmd01.Visible)
         Dim f = unlocked()
         Assert.Empty(seen)
         Assert.True(f.cmd30.Visible And f.mnustrip.Visible And f.cmdrun.Visible And f.cmdmove.Visible)
