@@ -1080,6 +1080,7 @@ Public Class caddy
     End Sub
 
     Private Sub mnuopen_Click(sender As Object, e As EventArgs) Handles mnuopen.Click
+        Call dataout(0)
         Call clearall()
         Call openfile()
     End Sub
@@ -1232,6 +1233,7 @@ Public Class caddy
     End Sub
 
     Private Sub mnuhelp_Click(sender As Object, e As EventArgs) Handles mnuhelp.Click
+        Call dataout(0)
         'full screen at start
         image1.Visible = True
         Call turnalloff()

@@ -1,6 +1,6 @@
 ' Starts the form as the program does, in a new folder of its own, and answers its modal
 ' dialogs: each message box or file dialog that opens takes the next answer (a button's
-' text, or a file's path), OK when none is left; what each message box said is kept in seen.
+' text, or a file's path, or Cancel), OK when none is left; what each message box said is kept in seen.
 Public Class helpers
     Implements IDisposable
 
@@ -82,7 +82,7 @@ Public Class helpers
             Dim controls = o.Controls.Cast(Of Control)()
             If said IsNot Nothing Then
                 seen.Add(o.Text + ": " + said.GetValue(o))
-            Else
+            ElseIf answer <> "Cancel" Then
                 controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = answer
                 answer = If(o.Text.StartsWith("Save"), "Save", "Open")
             End If

@@ -88,6 +88,12 @@ Public Class jobtests
     <Fact>
     Public Sub job07_open_custom_file()
         Dim f = unlocked()
+        f.edcbostartdelay.Text = "4"
+        answers.Enqueue("Cancel")
+        f.mnuopen.PerformClick()
+        f.cmdstart.Text = "pw"
+        key(f.cmdstart, vbCr)
+        Assert.Equal({"@ Mail", "4"}, {f.cmd01.Text, f.edcbostartdelay.Text})
         Dim custom = Path.Combine(newfolder(), "custom.ico")
         File.WriteAllText(custom, scrambled("3" & vbTab & "0.5" & vbTab & "open" & vbTab & " 7" & vbTab & " 9" & vbTab & vbLf & vbLf &
                                             "Shop" & vbTab & "http://shop.example" & vbTab & "ann" & vbTab & "pass" & vbTab & "0" & vbTab & vbLf))
@@ -184,6 +190,9 @@ Public Class jobtests
     <Fact>
     Public Sub job15_help_screen()
         Dim f = unlocked()
+        f.cmdstart.Text = "newpw"
+        answers.Enqueue("Yes")
+        f.ChangePasswordToolStripMenuItem.PerformClick()
         f.mnuhelp.PerformClick()
         Assert.True(f.image1.Visible)
         Assert.Equal(Screen.PrimaryScreen.WorkingArea.Width, f.Width)
@@ -194,6 +203,7 @@ Public Class jobtests
         Assert.False(f.image1.Visible)
         Assert.Equal(602, f.Width)
         Assert.True(f.cmd01.Visible)
+        Assert.Equal("newpw", f.startcode)
     End Sub
 
     <Fact>
