@@ -980,13 +980,13 @@ Public Class caddy
     Public Sub run1()
         If runflag = 1 Then
             SendKeys.SendWait("^a")
-            My.Computer.Keyboard.SendKeys(pvar(1, butnumber), True)
+            My.Computer.Keyboard.SendKeys(keytext(pvar(1, butnumber)), True)
             runflag = 0
             My.Computer.Keyboard.SendKeys(vbCr, True)
             Me.Visible = True
         Else
             SendKeys.SendWait("^a")
-            My.Computer.Keyboard.SendKeys(pvar(2, butnumber), True)
+            My.Computer.Keyboard.SendKeys(keytext(pvar(2, butnumber)), True)
             My.Computer.Keyboard.SendKeys(vbTab, True)
             Timer2.Enabled = True
         End If
@@ -994,12 +994,17 @@ Public Class caddy
     Public Sub run2()
         Call turnbutcolornormal()
         SendKeys.SendWait("^a")
-        My.Computer.Keyboard.SendKeys(pvar(3, butnumber), True)
+        My.Computer.Keyboard.SendKeys(keytext(pvar(3, butnumber)), True)
         If pvar(4, butnumber) = "1" Then
             My.Computer.Keyboard.SendKeys(vbCr, True)
         End If
         Me.Visible = True
     End Sub
+
+    Public Function keytext(ByVal s)
+        'SendKeys reads + ^ % ~ { as keys: in braces each one is typed as it is
+        keytext = System.Text.RegularExpressions.Regex.Replace("" & s, "[+^%~{]", "{$0}")
+    End Function
 
     Public Sub caplockcheck()
         If (System.Windows.Forms.Control.IsKeyLocked(Windows.Forms.Keys.CapsLock)) Then

@@ -60,6 +60,10 @@ Public Class jobtests
         pump(5000, Function() f.Visible)
         Assert.True(f.Visible)
         Assert.False(f.Timer1.Enabled Or f.Timer2.Enabled)
+        ' a box with no entry: nothing typed, the window comes back
+        mouse(f.cmd03)
+        pump(5000, Function() f.Visible)
+        Assert.True(f.Visible)
     End Sub
 
     <Fact>
