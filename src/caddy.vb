@@ -926,8 +926,8 @@ Public Class caddy
     Public Sub runstart(ByVal n)
         butnumber = n
         Call loaddelays()
-        Timer1.Interval = delaystart
-        Timer2.Interval = delaytab
+        Timer1.Interval = Math.Max(delaystart, 1)
+        Timer2.Interval = Math.Max(delaytab, 1)
         Timer1.Enabled = True
         Me.Visible = False
     End Sub

@@ -60,7 +60,8 @@ Public Class jobtests
         pump(5000, Function() f.Visible)
         Assert.True(f.Visible)
         Assert.False(f.Timer1.Enabled Or f.Timer2.Enabled)
-        ' a box with no entry: nothing typed, the window comes back
+        ' no start delay, and a box with no entry: nothing typed, the window comes back
+        f.edcbostartdelay.Text = "0"
         mouse(f.cmd03)
         pump(5000, Function() f.Visible)
         Assert.True(f.Visible)
