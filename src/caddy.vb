@@ -1176,24 +1176,24 @@ Public Class caddy
 
     Private Sub edlbluse_Click(sender As Object, e As EventArgs) Handles edlbluse.Click
         My.Computer.Clipboard.Clear()
-        My.Computer.Clipboard.SetText(edtxtuser.Text)
+        If edtxtuser.Text <> "" Then My.Computer.Clipboard.SetText(edtxtuser.Text)
     End Sub
 
     Private Sub edlblpw_Click(sender As Object, e As EventArgs) Handles edlblpw.Click
         My.Computer.Clipboard.Clear()
-        My.Computer.Clipboard.SetText(edtxtpw.Text)
+        If edtxtpw.Text <> "" Then My.Computer.Clipboard.SetText(edtxtpw.Text)
 
     End Sub
 
     Private Sub edlblwww_Click(sender As Object, e As EventArgs) Handles edlblwww.Click
         My.Computer.Clipboard.Clear()
-        My.Computer.Clipboard.SetText(edtxtwww.Text)
+        If edtxtwww.Text <> "" Then My.Computer.Clipboard.SetText(edtxtwww.Text)
 
     End Sub
 
     Private Sub edlblbutname_Click(sender As Object, e As EventArgs) Handles edlblbutname.Click
         My.Computer.Clipboard.Clear()
-        My.Computer.Clipboard.SetText(edtxtbutname.Text)
+        If edtxtbutname.Text <> "" Then My.Computer.Clipboard.SetText(edtxtbutname.Text)
 
     End Sub
 

@@ -88,6 +88,9 @@ Public Class jobtests
             click(pair.Item1)
             Assert.Equal(pair.Item2, Clipboard.GetText())
         Next
+        mouse(f.cmd03)
+        click(f.edlbluse)
+        Assert.Equal("", Clipboard.GetText())
     End Sub
 
     <Fact>
