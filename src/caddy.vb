@@ -1025,7 +1025,7 @@ Public Class caddy
             dialog.InitialDirectory = userdir
             If (dialog.ShowDialog() = DialogResult.OK) Then
                 Dim y As String
-                y = dialog.FileName.Substring(dialog.FileName.LastIndexOf("."))
+                y = System.IO.Path.GetExtension(dialog.FileName)
                 ffile = dialog.FileName
             End If
             If ffile = "" Then
@@ -1065,7 +1065,7 @@ Public Class caddy
             ' If OK is pressed
             If dialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                 Dim y As String
-                y = dialog.FileName.Substring(dialog.FileName.LastIndexOf("."))
+                y = System.IO.Path.GetExtension(dialog.FileName)
                 ffile = dialog.FileName
 
                 If ffile <> "" Then
