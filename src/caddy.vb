@@ -1033,7 +1033,7 @@ Public Class caddy
             End If
 
             pfile = ffile
-            userdir = ffile
+            userdir = System.IO.Path.GetDirectoryName(ffile)
             Call filends()
 
 
@@ -1071,7 +1071,7 @@ Public Class caddy
                 If ffile <> "" Then
                     System.IO.File.WriteAllText(ffile, optscramble)
                     pfile = ffile
-                    userdir = ffile
+                    userdir = System.IO.Path.GetDirectoryName(ffile)
                     Call filends()
                 Else
                     Exit Sub
