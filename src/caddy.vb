@@ -1024,8 +1024,6 @@ Public Class caddy
             dialog.Title = "Select an ico or text File"
             dialog.InitialDirectory = userdir
             If (dialog.ShowDialog() = DialogResult.OK) Then
-                Dim y As String
-                y = System.IO.Path.GetExtension(dialog.FileName)
                 ffile = dialog.FileName
             End If
             If ffile = "" Then
@@ -1064,8 +1062,6 @@ Public Class caddy
 
             ' If OK is pressed
             If dialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-                Dim y As String
-                y = System.IO.Path.GetExtension(dialog.FileName)
                 ffile = dialog.FileName
 
                 If ffile <> "" Then
