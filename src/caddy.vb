@@ -1146,7 +1146,7 @@ Public Class caddy
                    "Best to only use it when planning to begin a new custom file" +
                    vbLf +
                    "then to save that file.  Proceed to clear all data?", MsgBoxStyle.YesNoCancel, "WARNING on clearing data")
-        If a = 7 Or a = 2 Then
+        If a = vbNo Or a = vbCancel Then
             Exit Sub
         End If
         Call cleararray()
