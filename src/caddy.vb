@@ -63,8 +63,8 @@ Public Class caddy
         Dim flen As Integer
         Dim keepname As String
 
-        d = Chr(9)
-        r = Chr(10)
+        d = vbTab
+        r = vbLf
 
         '* File Read Input format
         f = optfile
@@ -88,7 +88,7 @@ Public Class caddy
                         End If
                         ch = ""             '* Get ready for next string
                         k = k + 1           '* Move to next Array column
-                    ElseIf r = Chr(10) Then
+                    ElseIf r = vbLf Then
                         'End of Row
                         If pvar(0, j) <> "" And j > 0 Then
                             If pvar(1, j) <> "" Then
@@ -1310,8 +1310,8 @@ Public Class caddy
         Dim j As Integer
         Dim ch As String
 
-        d = Chr(9)        'data tab
-        r = Chr(10)       'new line row
+        d = vbTab         'data tab
+        r = vbLf          'new line row
 
         f = ""          '* Start with blank output string
 
