@@ -1198,7 +1198,7 @@ Public Class caddy
         Dim a As Byte
         Dim b As String
         a = Asc(e.KeyChar)
-        If a = 10 Or a = 13 Then
+        If a = Keys.LineFeed Or a = Keys.Enter Then
             'Enter key pressed
             b = cmdstart.Text
             'check for correct pw in text box top left
@@ -1213,7 +1213,7 @@ Public Class caddy
                 cmdstart.Text = ""
             End If
 
-        ElseIf a = 27 And (image1.Visible Or cmdstart.Text = startcode) Then
+        ElseIf a = Keys.Escape And (image1.Visible Or cmdstart.Text = startcode) Then
             'Escape Key: leaves the help screen, or opens as Enter does when the password is right
             image1.Height = 100
             image1.Width = 50
@@ -1224,7 +1224,7 @@ Public Class caddy
             Me.Left = (Screen.PrimaryScreen.WorkingArea.Width - Me.Width) / 2
             Call turnonleft()
         End If
-        If a = 10 Or a = 13 Or a = 27 Then cmdmove.Focus()
+        If a = Keys.LineFeed Or a = Keys.Enter Or a = Keys.Escape Then cmdmove.Focus()
     End Sub
 
     Private Sub mnuabout_Click(sender As Object, e As EventArgs) Handles mnuabout.Click
