@@ -1196,13 +1196,11 @@ Public Class caddy
     Private Sub cmdstart_KeyPress(sender As Object, e As KeyPressEventArgs) Handles cmdstart.KeyPress
         Call caplockcheck()
         Dim a As Byte
-        Dim b As String
         a = Asc(e.KeyChar)
         If a = Keys.LineFeed Or a = Keys.Enter Then
             'Enter key pressed
-            b = cmdstart.Text
             'check for correct pw in text box top left
-            If b = startcode Then
+            If cmdstart.Text = startcode Then
                 cmdstart.Text = ""
                 Call turnonleft()
             ElseIf startcodenumber >= 3 Then
